@@ -1,5 +1,6 @@
 ''' <summary>
-''' Supplies the About dialog's $name$ and $ver$ placeholder values.
+''' The product's name and version: the main window's title, the About dialog's $name$ and $ver$
+''' placeholder values, and the product sent with feedback.
 ''' </summary>
 Module Common
     Public Const ProdName As String = "PocketOutlook Eraser"

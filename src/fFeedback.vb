@@ -51,7 +51,7 @@ Public Class fFeedback
             Application.DoEvents()
             ' The mode name becomes the first line of the body, and the bug flag is set only for
             ' ReportBug.
-            Dim result As String = WS.SendMessage(txtName.Text, txtEMail.Text, "PocketOutlook Eraser", "1.1", chkReply.Checked, Mode = enmFeedbackMode.ReportBug, Mode.ToString() & vbNewLine & txtBody.Text)
+            Dim result As String = WS.SendMessage(txtName.Text, txtEMail.Text, ProdName, ProdVer, chkReply.Checked, Mode = enmFeedbackMode.ReportBug, Mode.ToString() & vbNewLine & txtBody.Text)
 
             ' Only the exact reply "+OK" closes the form; any other reply leaves the text in place
             ' for a retry.

@@ -5,7 +5,7 @@ Imports Microsoft.WindowsMobile.PocketOutlook
 Public Class fMain
 
     Private Sub fMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "PocketOutlook Eraser 1.1"
+        Me.Text = ProdName & " " & ProdVer
     End Sub
 
     Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
