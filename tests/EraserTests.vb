@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window, erasing and the About box (jobs 1 to 3).
+''' The main window, erasing and the About box.
 ''' </summary>
 Public Class EraserTests
     Private ReadOnly _store As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())

@@ -1,7 +1,7 @@
 Imports System.Net.Sockets
 
 ''' <summary>
-''' The feedback form and its web service proxy (jobs 4 to 6), with the service's stand-in as the
+''' The feedback form and its web service proxy, with the service's stand-in as the
 ''' server, reached through the web proxy setting as the program would reach it through http_proxy.
 ''' </summary>
 Public Class FeedbackTests
